@@ -71,6 +71,7 @@ Module ModSK1230_Main
     Public gintSTART_Time As Integer '09.04.21
 
     Public gintBrand As Integer
+    Public gintLastNns As Integer
     Public gintLastWelvolor As Integer
 
 

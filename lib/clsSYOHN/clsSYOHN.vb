@@ -1,0 +1,22 @@
+' Product master (syohn) of the shop system: the products of an item number, for the grid.
+Public Class mclsSYOHN
+    Public mcnnMate As Npgsql.NpgsqlConnection
+    Public mobjcommDB As clsCommDB.mclsCommDB
+
+    Public mintKaisya As Integer
+    Public mintMaker As Integer
+    Public mstrHINBAN As String
+
+    ''' <summary>
+    ''' Fills the table with the item's products, in the columns that the grid binds; True when
+    ''' there is at least one.
+    ''' </summary>
+    Public Function Fnc品番より代表商品(ByVal dtbSyohn As DataTable) As Boolean
+        Dim dt As DataTable = fncSelect(mcnnMate, "SELECT cd AS acd, size AS asize, colo AS acolo, itak AS aitak, dkin AS adkin, genka AS agenka, pres AS apres, ukin AS aukin, ssdate AS assdate FROM syohn WHERE kaisya = @p0 AND maker = @p1 AND hinban = @p2 ORDER BY cd", mintKaisya, mintMaker, mstrHINBAN)
+        For Each col As DataColumn In dt.Columns
+            col.ColumnName = col.ColumnName.ToUpper
+        Next
+        dtbSyohn.Merge(dt)
+        Return dt.Rows.Count > 0
+    End Function
+End Class
