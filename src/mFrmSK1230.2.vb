@@ -638,7 +638,7 @@ Partial Public Class mFrmSK1230
                 lbl処理区分.Text = gstrフリー処理
             Case 1
                 Me.BackColor = gcolB新規
-                lbl処理区分.ForeColor = gcolF変更
+                lbl処理区分.ForeColor = gcolF新規
                 lbl処理区分.Text = gstr新規処理
             Case 2
                 Me.BackColor = gcolB変更
@@ -664,7 +664,7 @@ Partial Public Class mFrmSK1230
         If mintBoxNo = 2 Or mintBoxNo = 3 Then    '品番が選択されているとき品番一覧
             Call sub品番一覧検索_Out(1)
         Else
-            Call subHome_Key_Down(mintBoxNo)
+            Call subHome_Key_Down(mudt項目Data(mintBoxNo).mintHome)
         End If
     End Sub
 

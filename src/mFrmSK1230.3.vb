@@ -366,9 +366,9 @@ Partial Public Class mFrmSK1230
             ' because CInt converts it.
             txtNM.Text = mudt項目Data(4).mstrNewSet
             txtKISETU.Text = Format(CInt(mudt項目Data(5).mstrNewSet), "#0")
-            txtHINKUBN.Text = Format(CInt(mudt項目Data(6).mstrNewSet), "#0")
+            txtHINKUBN.Text = Format(CInt(mudt項目Data(F担当).mstrNewSet), "#0")
 
-            txtITEM.Text = Format(CInt(mudt項目Data(F担当).mstrNewSet), "#0")
+            txtITEM.Text = Format(CInt(mudt項目Data(6).mstrNewSet), "#0")
             txtLABELNO.Text = Format(CInt(mudt項目Data(14).mstrNewSet), "#0")
 
             txtKIKAKCD1.Text = Format(CInt(mudt項目Data(7).mstrNewSet), "#0")
@@ -555,7 +555,7 @@ Partial Public Class mFrmSK1230
             Select Case intHome
                 Case 9
                     txtMAKER.Text = Format(gfrmMs_Get.mlngOutCD, "####0")
-                    lblMaker.Text = gfrmMs_Get.mstrOutNM
+                    txtMAKER_NM.Text = gfrmMs_Get.mstrOutNM
                     Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
                 Case 30
                     txtHINBAN.Text = gfrmMs_Get.mstrOutCD
