@@ -25,7 +25,7 @@ Public Class mfrmMASTER_GET
     Public mstrOutCD As String
     Public mstrOutNM As String
 
-    Private WithEvents dgvList As New DataGridView
+    Protected WithEvents dgvList As New DataGridView
     Private WithEvents btnOK As New Button
     Private WithEvents btnCancel As New Button
     Private lblCond1 As New Label
@@ -64,8 +64,6 @@ Public Class mfrmMASTER_GET
         lblCond1.Text = fnc条件(mblnInCond1_Flag, mstrInCond1_Name, mlngInCond1_From, mlngInCond1_To)
         lblCond2.Text = fnc条件(mblnInCond2_Flag, mstrInCond2_Name, mlngInCond2_From, mlngInCond2_To)
         dgvList.DataSource = fnc一覧()
-        dgvList.Columns(0).HeaderText = "コード"
-        dgvList.Columns(1).HeaderText = "名称"
         dgvList.Focus()
     End Sub
 
@@ -75,28 +73,28 @@ Public Class mfrmMASTER_GET
     End Function
 
     'マスタ別の一覧
-    Private Function fnc一覧() As DataTable
+    Protected Overridable Function fnc一覧() As DataTable
         Select Case mintInMaster
             Case 9
-                Return fncSelect(mcnnMate, "SELECT cd, nm FROM maker WHERE kaisya = @p0 ORDER BY cd", mintInKaisya)
+                Return fncSelect(mcnnMate, "SELECT cd AS コード, nm AS 名称 FROM maker WHERE kaisya = @p0 ORDER BY cd", mintInKaisya)
             Case 5
-                Return fncSelect(mcnnMate, "SELECT cd, nm FROM bumon WHERE kaisya = @p0 ORDER BY cd", mintInKaisya)
+                Return fncSelect(mcnnMate, "SELECT cd AS コード, nm AS 名称 FROM bumon WHERE kaisya = @p0 ORDER BY cd", mintInKaisya)
             Case 13
-                Return fncSelect(mcnnMate, "SELECT sub AS cd, nm FROM sname WHERE kaisya = @p0 AND main = @p1 ORDER BY sub", mintInKaisya, mintInMasterSub)
+                Return fncSelect(mcnnMate, "SELECT sub AS コード, nm AS 名称 FROM sname WHERE kaisya = @p0 AND main = @p1 ORDER BY sub", mintInKaisya, mintInMasterSub)
             Case 14
-                Return fncSelect(mcnnMate, "SELECT cd, nm FROM tanto WHERE kaisya = @p0 ORDER BY cd", mintInKaisya)
+                Return fncSelect(mcnnMate, "SELECT cd AS コード, nm AS 名称 FROM tanto WHERE kaisya = @p0 ORDER BY cd", mintInKaisya)
             Case 28
-                Return fncSelect(mcnnMate, "SELECT cd, nm FROM lbcnt WHERE kaisya = @p0 ORDER BY cd", mintInKaisya)
+                Return fncSelect(mcnnMate, "SELECT cd AS コード, nm AS 名称 FROM lbcnt WHERE kaisya = @p0 ORDER BY cd", mintInKaisya)
             Case 291
-                Return fncSelect(mcnnMate, "SELECT meis AS cd, nm FROM kikak WHERE kaisya = @p0 AND bumon BETWEEN @p1 AND @p2 AND kikakcd BETWEEN @p3 AND @p4 AND meis > 0 ORDER BY meis", mintInKaisya, mlngInCond1_From, mlngInCond1_To, mlngInCond2_From, mlngInCond2_To)
+                Return fncSelect(mcnnMate, "SELECT meis AS コード, nm AS 名称 FROM kikak WHERE kaisya = @p0 AND bumon BETWEEN @p1 AND @p2 AND kikakcd BETWEEN @p3 AND @p4 AND meis > 0 ORDER BY meis", mintInKaisya, mlngInCond1_From, mlngInCond1_To, mlngInCond2_From, mlngInCond2_To)
             Case 30
-                Return fncSelect(mcnnMate, "SELECT hinban AS cd, nm FROM hinban WHERE kaisya = @p0 AND maker BETWEEN @p1 AND @p2 ORDER BY hinban", mintInKaisya, mlngInCond1_From, mlngInCond1_To)
+                Return fncSelect(mcnnMate, "SELECT hinban AS コード, nm AS 名称 FROM hinban WHERE kaisya = @p0 AND maker BETWEEN @p1 AND @p2 ORDER BY hinban", mintInKaisya, mlngInCond1_From, mlngInCond1_To)
             Case Else
-                Return fncSelect(mcnnMate, "SELECT '' AS cd, '' AS nm WHERE false")
+                Return fncSelect(mcnnMate, "SELECT '' AS コード, '' AS 名称 WHERE false")
         End Select
     End Function
 
-    Private Sub sub選択()
+    Protected Overridable Sub sub選択()
         If dgvList.CurrentRow Is Nothing Then Exit Sub
         mstrOutCD = CStr(dgvList.CurrentRow.Cells(0).Value)
         mlngOutCD = CLng(Val(mstrOutCD))
