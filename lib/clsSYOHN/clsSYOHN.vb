@@ -12,10 +12,7 @@ Public Class mclsSYOHN
     ''' there is at least one.
     ''' </summary>
     Public Function Fnc品番より代表商品(ByVal dtbSyohn As DataTable) As Boolean
-        Dim dt As DataTable = fncSelect(mcnnMate, "SELECT cd AS acd, size AS asize, colo AS acolo, itak AS aitak, dkin AS adkin, genka AS agenka, pres AS apres, ukin AS aukin, ssdate AS assdate FROM syohn WHERE kaisya = @p0 AND maker = @p1 AND hinban = @p2 ORDER BY cd", mintKaisya, mintMaker, mstrHINBAN)
-        For Each col As DataColumn In dt.Columns
-            col.ColumnName = col.ColumnName.ToUpper
-        Next
+        Dim dt As DataTable = fncSelect(mcnnMate, "SELECT cd AS ""ACD"", size AS ""ASIZE"", colo AS ""ACOLO"", itak AS ""AITAK"", dkin AS ""ADKIN"", genka AS ""AGENKA"", pres AS ""APRES"", ukin AS ""AUKIN"", ssdate AS ""ASSDATE"" FROM syohn WHERE kaisya = @p0 AND maker = @p1 AND hinban = @p2 ORDER BY cd", mintKaisya, mintMaker, mstrHINBAN)
         dtbSyohn.Merge(dt)
         Return dt.Rows.Count > 0
     End Function
