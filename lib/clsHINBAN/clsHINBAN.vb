@@ -83,34 +83,41 @@ Public Class mclsHINBAN
     End Function
 
     Public Function fnc品番_新規() As Boolean
-        Try
-            mobjcommDB.pfcGetSysdate()
-            Return fncExecute(mcnnMate, "INSERT INTO hinban (kaisya, maker, hinban, " & String.Join(", ", mstr列) & ", tnmtno, pgmid, tanto, insdate, instime, upddate, updtime) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12, @p13, @p14, @p15, @p16, @p17, @p18, @p19, @p20, @p21, @p22, @p23, @p22, @p23)",
-                mintKAISYA, mintMAKER, mstrHINBAN, fnc項目値(4), fnc項目値(5), fnc項目値(6), fnc項目値(7), fnc項目値(8), fnc項目値(9), fnc項目値(10), fnc項目値(11), fnc項目値(12),
-                fnc項目値(13), fnc項目値(14), fnc項目値(15), fnc項目値(16), fnc項目値(17), fnc項目値(18), fnc項目値(19),
-                mintTNMTNO, mstrPGMID, mlngTANTO, mobjcommDB.mintSYSDATE, mobjcommDB.mintSYSDATE_Time) = 1
-        Catch ex As System.Exception
-            Return False
-        End Try
+        Return fnc書込(True)
+    End Function
+
+    Public Function fnc品番_変更() As Boolean
+        Return fnc書込(False)
     End Function
 
     ''' <summary>
-    ''' Updates the fields whose mbln有効 flag is set, with the audit fields and the server date.
+    ''' Inserts row 0 (every field) or updates it (the fields whose mbln有効 flag is set), with the
+    ''' audit fields and the database server's date and time.
     ''' </summary>
-    Public Function fnc品番_変更() As Boolean
-        Dim lstValue As New List(Of Object) From {mintKAISYA, mintMAKER, mstrHINBAN, mintTNMTNO, mstrPGMID, mlngTANTO}
-        Dim strSet As String = "tnmtno = @p3, pgmid = @p4, tanto = @p5, upddate = @p6, updtime = @p7"
+    Private Function fnc書込(ByVal bln新規 As Boolean) As Boolean
         Try
             mobjcommDB.pfcGetSysdate()
-            lstValue.Add(mobjcommDB.mintSYSDATE)
-            lstValue.Add(mobjcommDB.mintSYSDATE_Time)
+            Dim lstValue As New List(Of Object) From {mintKAISYA, mintMAKER, mstrHINBAN, mintTNMTNO, mstrPGMID, mlngTANTO, mobjcommDB.mintSYSDATE, mobjcommDB.mintSYSDATE_Time}
+            Dim lstCol As New List(Of String) From {"tnmtno", "pgmid", "tanto", "upddate", "updtime"}
+            Dim lstPrm As New List(Of String) From {"@p3", "@p4", "@p5", "@p6", "@p7"}
+            If bln新規 Then
+                lstCol.AddRange({"kaisya", "maker", "hinban", "insdate", "instime"})
+                lstPrm.AddRange({"@p0", "@p1", "@p2", "@p6", "@p7"})
+            End If
             For intIndex As Integer = 最初の項目 To 最初の項目 + mstr列.Length - 1
-                If mbln有効(intIndex) Then
-                    strSet &= ", " & mstr列(intIndex - 最初の項目) & " = @p" & lstValue.Count
+                If bln新規 OrElse mbln有効(intIndex) Then
+                    lstCol.Add(mstr列(intIndex - 最初の項目))
+                    lstPrm.Add("@p" & lstValue.Count)
                     lstValue.Add(fnc項目値(intIndex))
                 End If
             Next
-            Return fncExecute(mcnnMate, "UPDATE hinban SET " & strSet & " WHERE kaisya = @p0 AND maker = @p1 AND hinban = @p2", lstValue.ToArray) = 1
+            Dim strSQL As String
+            If bln新規 Then
+                strSQL = "INSERT INTO hinban (" & String.Join(", ", lstCol) & ") VALUES (" & String.Join(", ", lstPrm) & ")"
+            Else
+                strSQL = "UPDATE hinban SET " & String.Join(", ", lstCol.Select(Function(strCol, i) strCol & " = " & lstPrm(i))) & " WHERE kaisya = @p0 AND maker = @p1 AND hinban = @p2"
+            End If
+            Return fncExecute(mcnnMate, strSQL, lstValue.ToArray) = 1
         Catch ex As System.Exception
             Return False
         End Try

@@ -47,7 +47,6 @@ Public Class mFrmPassWord
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCancel.Click
-        mintPassWord = 0
         Me.Close()
     End Sub
 End Class

@@ -104,7 +104,7 @@ Public Class cntFkeyPanel
         Dim intIdx As Integer = intKey
         If mintPage = 2 AndAlso intKey <= 12 Then intIdx = intKey + 12
 
-        If intIdx < 1 OrElse intIdx > 24 OrElse intIdx > UBound(mcntFPintF_FUNC) Then Exit Sub
+        If intIdx < 1 OrElse intIdx > 24 Then Exit Sub
         If mcntFPintF_FUNC(intIdx) Then
             RaiseEvent cntFkey_Down(intIdx)
         End If

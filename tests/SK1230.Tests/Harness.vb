@@ -18,6 +18,10 @@ Module Harness
     Private mbytIniLast() As Byte
     Private mexFailure As Exception
 
+    Sub New()
+        AddHandler Application.ThreadException, Sub(sender, e) mexFailure = If(mexFailure, e.Exception)
+    End Sub
+
     Public ReadOnly Property IniPath As String
         Get
             Return Path.Combine(Application.StartupPath, "INI", "初期設定.xml")
@@ -77,7 +81,6 @@ Module Harness
                     End Try
                     frm.Close()
                 End Sub
-            AddHandler Application.ThreadException, Sub(sender, e) mexFailure = If(mexFailure, e.Exception)
             stepper.Start()
             watcher.Start()
             ModSK1230_Main.main()
