@@ -17,8 +17,7 @@ Public Class ItemTests
                 Assert.Equal("織ネーム", Box(frm, "txtLABELNO_NM").Text)
                 Assert.Equal("12,000", Box(frm, "txtGenka").Text)
                 Assert.True(frm.dgvSyohn.Visible)
-                Assert.Equal(2, gdtbSyohn.Rows.Count)
-                Assert.Equal("L", gdtbSyohn.Rows(1)("ASIZE"))
+                Assert.Equal({"1000100101", "1000100102"}, GridCodes(frm))
                 Assert.False(Box(frm, "txtMAKER").Enabled)
                 For Each intKey As Integer In {3, 7, 8, 12}
                     Assert.True(frm.CntFP.mcntFPintF_FUNC(intKey), "F" & intKey)
@@ -26,8 +25,17 @@ Public Class ItemTests
                 For Each intKey As Integer In {1, 5, 6, 9, 11}
                     Assert.False(frm.CntFP.mcntFPintF_FUNC(intKey), "F" & intKey)
                 Next
+
+                ' A second item in the same run lists its own products on screen.
+                Press(frm, Keys.F3)
+                LoadItem(frm, "20", "S2001")
+                Assert.Equal({"2000200101"}, GridCodes(frm))
             End Sub)
     End Sub
+
+    Private Function GridCodes(ByVal frm As mFrmSK1230) As String()
+        Return frm.dgvSyohn.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)).ToArray()
+    End Function
 
     <Fact>
     Public Sub Unknown_item_opens_new_mode_with_the_defaults_and_F12_inserts_it()
