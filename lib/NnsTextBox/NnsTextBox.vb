@@ -76,7 +76,7 @@ Public Class NnsTextBox
         MyBase.OnKeyDown(e)
     End Sub
 
-    ' 入力文字の制限（数字限定、半角英数、バイト数）
+    ' 入力文字の制限（数字限定・IME_DISABLED は数字のみ、半角英数、バイト数）
     Protected Overrides Sub OnKeyPress(ByVal e As System.Windows.Forms.KeyPressEventArgs)
         Dim c As Char = e.KeyChar
 
@@ -84,7 +84,7 @@ Public Class NnsTextBox
             e.Handled = True                ' ビープ・改行なし
         ElseIf Char.IsControl(c) Then
             ' Backspace など制御文字は通す
-        ElseIf NnsMode = USE_MODE.数字限定 AndAlso Not (c >= "0"c AndAlso c <= "9"c) Then
+        ElseIf (NnsMode = USE_MODE.数字限定 OrElse NnsMode = USE_MODE.IME_DISABLED) AndAlso Not (c >= "0"c AndAlso c <= "9"c) Then
             e.Handled = True
         ElseIf NnsMode = USE_MODE.C_半角英数 AndAlso Not ((c >= "0"c AndAlso c <= "9"c) OrElse (c >= "A"c AndAlso c <= "Z"c) OrElse (c >= "a"c AndAlso c <= "z"c)) Then
             e.Handled = True

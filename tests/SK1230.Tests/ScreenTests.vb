@@ -89,6 +89,8 @@ Public Class ScreenTests
                 Dim txtMAKER As NnsTextBox.NnsTextBox = Box(frm, "txtMAKER")
                 Assert.True(KeyPress(txtMAKER, "a"c))
                 Assert.False(KeyPress(txtMAKER, "5"c))
+                ' The code and amount boxes that the layout turns to IME_DISABLED take digits only too.
+                Assert.True(KeyPress(Box(frm, "txtKISETU"), "S"c))
                 Dim txtNM As NnsTextBox.NnsTextBox = Box(frm, "txtNM")
                 txtNM.Text = "品番名品番名品番名品"
                 Assert.True(KeyPress(txtNM, "x"c))
