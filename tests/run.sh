@@ -1,11 +1,12 @@
 #!/bin/bash
 # Builds SK1230 and runs its tests on a clean checkout: installs what is missing (Mono with
-# Windows Forms and Shift_JIS, Xvfb, the fonts, PostgreSQL), starts the database stand-in and a
-# virtual display, and runs the xunit suite with the console runner from the test output folder.
+# Windows Forms and Shift_JIS, Xvfb, openbox for the README's start command, the fonts,
+# PostgreSQL), starts the database stand-in and a virtual display, and runs the xunit suite with
+# the console runner from the test output folder.
 set -e
 root=$(cd "$(dirname "$0")/.." && pwd)
 missing=""
-for p in mono-devel libmono-system-windows-forms4.0-cil libmono-i18n-cjk4.0-cil xvfb xauth fonts-ipafont-gothic; do
+for p in mono-devel libmono-system-windows-forms4.0-cil libmono-i18n-cjk4.0-cil xvfb xauth openbox fonts-ipafont-gothic; do
     dpkg -s "$p" >/dev/null 2>&1 || missing="$missing $p"
 done
 if [ -n "$missing" ]; then
