@@ -212,6 +212,7 @@ Module ModSK1230_Main
         ' ShowDialog blocks until the main form closes, so the exit steps below run only after the
         ' operator leaves the screen.
         frmMainForm.ShowDialog()
+        frmMainForm.Dispose()
         frmMainForm = Nothing
 
 

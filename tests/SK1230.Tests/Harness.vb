@@ -10,9 +10,8 @@ Imports System.Threading
 Module Harness
     Public ReadOnly Messages As New List(Of String)
     Private ReadOnly Answers As New Queue(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
-    ' Dialogs answered while they show (one instance may show again), and every form seen.
+    ' Dialogs answered while they show (one instance may show again).
     Private ReadOnly Handled As New HashSet(Of Form)
-    Private ReadOnly Seen As New HashSet(Of Form)
     Private ReadOnly ShiftJis As Text.Encoding = Text.Encoding.GetEncoding("Shift_JIS")
     Private mbytIni() As Byte
     Private mbytIniLast() As Byte
@@ -50,7 +49,6 @@ Module Harness
             Messages.Clear()
             Answers.Clear()
             Handled.Clear()
-            Seen.Clear()
             ' main leaves these Nothing when it ends; the module creates them only once.
             gobjCommDB = New clsCommDB.mclsCommDB
             gobjMAKER = New clsMAKER.mclsMAKER
@@ -72,7 +70,6 @@ Module Harness
                     Dim frm As mFrmSK1230 = Application.OpenForms.OfType(Of mFrmSK1230)().FirstOrDefault()
                     If frm Is Nothing OrElse Not frm.Visible Then Exit Sub
                     stepper.Stop()
-                    Seen.Add(frm)
                     Try
                         Application.DoEvents()
                         steps(frm)
@@ -86,10 +83,6 @@ Module Harness
             ModSK1230_Main.main()
             stepper.Dispose()
             watcher.Dispose()
-            ' Forms left to the finalizer would be disposed after Mono's GDI+ has shut down.
-            For Each frm As Form In Seen.Concat(Application.OpenForms.Cast(Of Form)()).ToList()
-                frm.Dispose()
-            Next
         Catch ex As Exception
             mexFailure = If(mexFailure, ex)
         Finally
@@ -130,7 +123,6 @@ Module Harness
 
     Private Sub AnswerDialog(ByVal sender As Object, ByVal e As EventArgs)
         Dim top As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Visible)
-        If top IsNot Nothing Then Seen.Add(top)
         If top Is Nothing OrElse TypeOf top Is mFrmSK1230 OrElse Handled.Contains(top) Then Exit Sub
         Dim strMsg As String = MessageText(top)
         If Answers.Count > 0 AndAlso Answers.Peek().Key(top) Then

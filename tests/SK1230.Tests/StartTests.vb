@@ -3,8 +3,10 @@ Public Class StartTests
 
     <Fact>
     Public Sub Start_lays_out_the_screen_with_its_header_and_exit_writes_the_settings_back()
+        Dim frmMain As mFrmSK1230 = Nothing
         RunProgram(
             Sub(frm)
+                frmMain = frm
                 Assert.Equal("品番マスタ メンテナンス", frm.CntHP.mcntHP_NAME(0))
                 Assert.Equal("1", frm.CntHP.mcntHP_NAME(4))
                 Assert.Equal("1", frm.CntHP.mcntHP_NAME(8))
@@ -25,6 +27,7 @@ Public Class StartTests
                 Assert.False(frm.Visible)
             End Sub)
 
+        Assert.True(frmMain.IsDisposed)
         Dim strIni As String = ReadIni()
         Assert.Contains("<Xml担当者>00042</Xml担当者>", strIni)
         Assert.Contains("<Xml担当Level>3</Xml担当Level>", strIni)
