@@ -109,10 +109,14 @@ Partial Public Class mFrmSK1230
         Me.mbln有効(intIndex) = True
 
         ' 品番名
-        For intIndex = 4 To 18
-            ' The flag is cleared before the level check, so a field that fails the check ends
-            ' up disabled even if an earlier call enabled it.
+        ' The flags are cleared before any row sets them, since a row may set another row's
+        ' flag, so a field that fails the check ends up disabled even if an earlier call
+        ' enabled it.
+        For intIndex = 4 To 19
             Me.mbln有効(intIndex) = False
+            gobjHINBAN.mbln有効(intIndex) = False
+        Next intIndex
+        For intIndex = 4 To 18
             ' A level of 0 or less keeps the field off whatever the user's level. Otherwise
             ' the field is shown when its level is at or above either the terminal level or
             ' the staff level. For example, field level 3 with terminal level 5 and staff

@@ -16,6 +16,10 @@ Public Class StartTests
                 Assert.Equal(New Point(222, 178), txtNM.Location)
                 Assert.Equal("品番名*:", Find(Of Label)(frm, "lblNm").Text)
                 Assert.Equal(New Point(196, 40), Box(frm, "txtHINBAN").Location)
+                ' Every row passes the level check, so every field is enabled in both copies.
+                For intIndex As Integer = 4 To 19
+                    Assert.True(frm.mbln有効(intIndex) And gobjHINBAN.mbln有効(intIndex), "flag " & intIndex)
+                Next
                 Assert.Equal("F1", frm.CntFP.mcntFPstrL_NAME(1))
                 Assert.True(frm.CntFP.mcntFPintF_FUNC(1))
                 Assert.False(frm.CntFP.mcntFPintF_FUNC(12))
