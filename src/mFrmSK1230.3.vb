@@ -475,8 +475,8 @@ Partial Public Class mFrmSK1230
         If intHome = 30 Then
             gfrmMs_Get.mblnInCond1_Flag = False
             gfrmMs_Get.mstrInCond1_Name = VB.Replace(mudt項目Data(2).mstrName, "*", "")
-            gfrmMs_Get.mlngInCond1_From = CInt(Me.txtMAKER.Text)
-            gfrmMs_Get.mlngInCond1_To = CInt(Me.txtMAKER.Text)
+            gfrmMs_Get.mlngInCond1_From = CInt(Val(Me.txtMAKER.Text))
+            gfrmMs_Get.mlngInCond1_To = CInt(Val(Me.txtMAKER.Text))
 
         End If
 
@@ -497,38 +497,38 @@ Partial Public Class mFrmSK1230
 
             Case 291
                 intIndex = 291
-                gfrmMs_Get.mlngInCond1_From = CInt(Me.txtITEM.Text)
-                gfrmMs_Get.mlngInCond1_To = CInt(Me.txtITEM.Text)
+                gfrmMs_Get.mlngInCond1_From = CInt(Val(Me.txtITEM.Text))
+                gfrmMs_Get.mlngInCond1_To = CInt(Val(Me.txtITEM.Text))
                 gfrmMs_Get.mlngInCond2_From = 1
                 gfrmMs_Get.mlngInCond2_To = 1
             Case 292
                 intIndex = 291
-                gfrmMs_Get.mlngInCond1_From = CInt(Me.txtITEM.Text)
-                gfrmMs_Get.mlngInCond1_To = CInt(Me.txtITEM.Text)
+                gfrmMs_Get.mlngInCond1_From = CInt(Val(Me.txtITEM.Text))
+                gfrmMs_Get.mlngInCond1_To = CInt(Val(Me.txtITEM.Text))
                 gfrmMs_Get.mlngInCond2_From = 2
                 gfrmMs_Get.mlngInCond2_To = 2
             Case 293
                 intIndex = 291
-                gfrmMs_Get.mlngInCond1_From = CInt(Me.txtITEM.Text)
-                gfrmMs_Get.mlngInCond1_To = CInt(Me.txtITEM.Text)
+                gfrmMs_Get.mlngInCond1_From = CInt(Val(Me.txtITEM.Text))
+                gfrmMs_Get.mlngInCond1_To = CInt(Val(Me.txtITEM.Text))
                 gfrmMs_Get.mlngInCond2_From = 3
                 gfrmMs_Get.mlngInCond2_To = 3
             Case 294
                 intIndex = 291
-                gfrmMs_Get.mlngInCond1_From = CInt(Me.txtITEM.Text)
-                gfrmMs_Get.mlngInCond1_To = CInt(Me.txtITEM.Text)
+                gfrmMs_Get.mlngInCond1_From = CInt(Val(Me.txtITEM.Text))
+                gfrmMs_Get.mlngInCond1_To = CInt(Val(Me.txtITEM.Text))
                 gfrmMs_Get.mlngInCond2_From = 4
                 gfrmMs_Get.mlngInCond2_To = 4
             Case 295
                 intIndex = 291
-                gfrmMs_Get.mlngInCond1_From = CInt(Me.txtITEM.Text)
-                gfrmMs_Get.mlngInCond1_To = CInt(Me.txtITEM.Text)
+                gfrmMs_Get.mlngInCond1_From = CInt(Val(Me.txtITEM.Text))
+                gfrmMs_Get.mlngInCond1_To = CInt(Val(Me.txtITEM.Text))
                 gfrmMs_Get.mlngInCond2_From = 5
                 gfrmMs_Get.mlngInCond2_To = 5
             Case 296
                 intIndex = 291
-                gfrmMs_Get.mlngInCond1_From = CInt(Me.txtITEM.Text)
-                gfrmMs_Get.mlngInCond1_To = CInt(Me.txtITEM.Text)
+                gfrmMs_Get.mlngInCond1_From = CInt(Val(Me.txtITEM.Text))
+                gfrmMs_Get.mlngInCond1_To = CInt(Val(Me.txtITEM.Text))
                 gfrmMs_Get.mlngInCond2_From = 6
                 gfrmMs_Get.mlngInCond2_To = 6
         End Select
@@ -536,8 +536,8 @@ Partial Public Class mFrmSK1230
 
         If intHome = 291 Then
             intIndex = 291
-            gfrmMs_Get.mlngInCond1_From = CInt(Me.txtITEM.Text)
-            gfrmMs_Get.mlngInCond1_To = CInt(Me.txtITEM.Text)
+            gfrmMs_Get.mlngInCond1_From = CInt(Val(Me.txtITEM.Text))
+            gfrmMs_Get.mlngInCond1_To = CInt(Val(Me.txtITEM.Text))
         End If
 
         ' Codes of 900 or more open no dialog. 1303 and 1391 are remapped before this check.
@@ -649,27 +649,27 @@ Partial Public Class mFrmSK1230
     End Sub
 
     Private Sub txtKIKAKCD1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtKIKAKCD1.MouseDoubleClick
-        Call subHome_Key_Down(2901)
+        Call subHome_Key_Down(291)
     End Sub
 
     Private Sub txtKIKAKCD2_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtKIKAKCD2.DoubleClick
-        Call subHome_Key_Down(2902)
+        Call subHome_Key_Down(292)
     End Sub
 
     Private Sub txtKIKAKCD3_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtKIKAKCD3.DoubleClick
-        Call subHome_Key_Down(2903)
+        Call subHome_Key_Down(293)
     End Sub
 
     Private Sub txtKIKAKCD4_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtKIKAKCD4.DoubleClick
-        Call subHome_Key_Down(2904)
+        Call subHome_Key_Down(294)
     End Sub
 
     Private Sub txtKIKAKCD5_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtKIKAKCD5.DoubleClick
-        Call subHome_Key_Down(2905)
+        Call subHome_Key_Down(295)
     End Sub
 
     Private Sub txtKIKAKCD6_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtKIKAKCD6.DoubleClick
-        Call subHome_Key_Down(2906)
+        Call subHome_Key_Down(296)
     End Sub
 
 #End Region

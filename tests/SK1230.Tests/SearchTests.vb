@@ -8,6 +8,16 @@ Public Class SearchTests
     Public Sub Master_searches_fill_the_chosen_code_and_name()
         RunProgram(
             Sub(frm)
+                ' With no brand typed, the item-number search lists none.
+                Dim intRows As Integer = -1
+                Answer(Of frmMASTER_GET.mfrmMASTER_GET)(
+                    Sub(d)
+                        intRows = Find(Of DataGridView)(d, "dgvList").Rows.Count
+                        Find(Of Button)(d, "btnCancel").PerformClick()
+                    End Sub)
+                DoubleClick(Box(frm, "txtHINBAN"))
+                Assert.Equal(0, intRows)
+
                 MoveTo(frm, "txtMAKER")
                 Choose("20")
                 Press(frm, Keys.Home)
@@ -30,6 +40,10 @@ Public Class SearchTests
                 Choose("1")
                 Press(frm, Keys.Home)
                 Assert.Equal("ショート", Box(frm, "txtKIKAKCD3_NM").Text)
+                MoveTo(frm, "txtKIKAKCD2")
+                Choose("1")
+                DoubleClick(Box(frm, "txtKIKAKCD2"))
+                Assert.Equal("無地", Box(frm, "txtKIKAKCD2_NM").Text)
 
                 MoveTo(frm, "txtHINKUBN")
                 Choose("2")
@@ -46,11 +60,15 @@ Public Class SearchTests
                 TypeInto(frm, "txtMAKER", "10")
                 MoveTo(frm, "txtHINBAN")
                 Choose("A1001")
-                GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Box(frm, "txtHINBAN"), {EventArgs.Empty})
-                Application.DoEvents()
+                DoubleClick(Box(frm, "txtHINBAN"))
                 Assert.Equal("A1001", Box(frm, "txtHINBAN").Text)
                 Assert.Equal("ウールジャケット", Box(frm, "txtNM").Text)
             End Sub)
+    End Sub
+
+    Private Sub DoubleClick(ByVal ctl As Control)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctl, {EventArgs.Empty})
+        Application.DoEvents()
     End Sub
 
     <Fact>
