@@ -185,7 +185,7 @@ Partial Public Class mFrmSK1230
             cntlbl(cntlblIndex).Text = ""
         End If
 
-        If txtKIKAKCD1.Text = "" Then
+        If cntTextBox(cntlblIndex).Text = "" Then
             Exit Sub
         End If
 

@@ -55,6 +55,15 @@ Public Class ScreenTests
                 TypeInto(frm, "txtLABELNO", "9")
                 MoveTo(frm, "txtNM")
                 Assert.Equal("ラベルがありません", Box(frm, "txtLABELNO_NM").Text)
+
+                ' An item left again looks up each filled spec slot, whichever slots are blank.
+                TypeInto(frm, "txtITEM", "100")
+                MoveTo(frm, "txtNM")
+                Assert.Equal("国産", Box(frm, "txtKIKAKCD6_NM").Text)
+                Box(frm, "txtKIKAKCD1").Text = ""
+                TypeInto(frm, "txtITEM", "100")
+                MoveTo(frm, "txtNM")
+                Assert.Equal("国産", Box(frm, "txtKIKAKCD6_NM").Text)
             End Sub)
     End Sub
 
