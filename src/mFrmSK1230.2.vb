@@ -737,6 +737,13 @@ Partial Public Class mFrmSK1230
         ' While dgvSyohn is visible, leaving the product number box does no lookup.
         If dgvSyohn.Visible = True Then Exit Sub
 
+        ' With the brand box empty there is no brand to look the item number up under.
+        If txtMAKER.Text = vbNullString Then
+            txtMAKER_NM.Text = "ブランドがありません"
+            txtMAKER.Focus()
+            Exit Sub
+        End If
+
         Dim blnERR As Boolean
 
         blnERR = fncHINBAN_Check()

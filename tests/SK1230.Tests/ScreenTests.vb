@@ -13,6 +13,13 @@ Public Class ScreenTests
                 TypeInto(frm, "txtMAKER", "99")
                 MoveTo(frm, "txtHINBAN")
                 Assert.Equal("ブランドがありません", Box(frm, "txtMAKER_NM").Text)
+                ' An item number left with the brand box empty loads nothing.
+                TypeInto(frm, "txtMAKER", "10")
+                Box(frm, "txtMAKER").Text = ""
+                TypeInto(frm, "txtHINBAN", "A1001")
+                MoveTo(frm, "txtNM")
+                Assert.Equal("ブランドがありません", Box(frm, "txtMAKER_NM").Text)
+                Assert.Equal(gstrフリー処理, frm.lbl処理区分.Text)
             End Sub)
     End Sub
 
