@@ -283,8 +283,8 @@ Partial Public Class mFrmSK1230
 
             '企画CD１～６
             If txtKIKAKCD1.Text = vbNullString Then
-                ' Empty planning codes are stored as 0, and the label number below works the same
-                ' way.
+                ' Empty planning codes are stored as 0, and the label number, consignment and amounts
+                ' below work the same way.
                 .mudtHINBAN(i).mintKIKAKCD1 = 0
             Else
                 .mudtHINBAN(i).mintKIKAKCD1 = CInt(txtKIKAKCD1.Text)
@@ -337,14 +337,30 @@ Partial Public Class mFrmSK1230
                 .mudtHINBAN(i).mintLABELNO = CInt(txtLABELNO.Text)
             End If
 
-            .mudtHINBAN(i).mintITAK = CInt(txtItak.Text)
+            If txtItak.Text = vbNullString Then
+                .mudtHINBAN(i).mintITAK = 0
+            Else
+                .mudtHINBAN(i).mintITAK = CInt(txtItak.Text)
+            End If
 
             '原価
-            .mudtHINBAN(i).mdecGENKA = CDec(txtGenka.Text)
+            If txtGenka.Text = vbNullString Then
+                .mudtHINBAN(i).mdecGENKA = 0
+            Else
+                .mudtHINBAN(i).mdecGENKA = CDec(txtGenka.Text)
+            End If
 
-            .mudtHINBAN(i).mdecPRES = CDec(txtPres.Text)
+            If txtPres.Text = vbNullString Then
+                .mudtHINBAN(i).mdecPRES = 0
+            Else
+                .mudtHINBAN(i).mdecPRES = CDec(txtPres.Text)
+            End If
 
-            .mudtHINBAN(i).mdecUKIN = CDec(txtUkin.Text)
+            If txtUkin.Text = vbNullString Then
+                .mudtHINBAN(i).mdecUKIN = 0
+            Else
+                .mudtHINBAN(i).mdecUKIN = CDec(txtUkin.Text)
+            End If
         End With
         Return True
     End Function

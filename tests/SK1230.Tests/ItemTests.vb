@@ -76,19 +76,22 @@ Public Class ItemTests
 
     <Fact>
     Public Sub Change_writes_the_fields_the_screen_shows_and_keeps_the_others()
-        Execute("UPDATE hinban SET nm = '長袖シャツ', genka = 3000, upddate = 0 WHERE maker = 20 AND hinban = 'S2001'")
+        Execute("UPDATE hinban SET nm = '長袖シャツ', genka = 3000, ukin = 9800, upddate = 0 WHERE maker = 20 AND hinban = 'S2001'")
         RunProgram(
             Sub(frm)
                 gblnIni実行chk = False
                 LoadItem(frm, "20", "S2001")
                 TypeInto(frm, "txtNM", "長袖シャツ改")
                 TypeInto(frm, "txtGenka", "3,500")
+                Box(frm, "txtUkin").Text = ""
                 Press(frm, Keys.F12)
                 Assert.Contains("を変更登録しました。", Find(Of Label)(frm.CntFP, "lblMsg").Text)
             End Sub)
-        Dim dt As DataTable = Query("SELECT nm, genka, upddate FROM hinban WHERE maker = 20 AND hinban = 'S2001'")
+        Dim dt As DataTable = Query("SELECT nm, genka, ukin, upddate FROM hinban WHERE maker = 20 AND hinban = 'S2001'")
         Assert.Equal("長袖シャツ改", dt.Rows(0)("nm"))
         Assert.Equal(3500D, dt.Rows(0)("genka"))
+        ' An amount box left empty is stored as 0.
+        Assert.Equal(0D, dt.Rows(0)("ukin"))
 
         ' Levels above every layout row hide the fields, and a hidden field keeps its stored value.
         RunProgram(
