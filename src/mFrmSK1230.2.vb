@@ -621,6 +621,7 @@ Partial Public Class mFrmSK1230
         ElseIf e = F設定 Then
             Dim ofrm As New FrmSK1230_設定
             ofrm.ShowDialog()
+            ofrm.Dispose()
             ofrm = Nothing
             ' Redraws the panel after the settings dialog closes.
             Call CntFP.cntsubFP_Disp(1)

@@ -128,6 +128,7 @@ Partial Public Class mFrmSK1230
                 mintBoxNo = 3
                 txtNM.Focus()
             End If
+            .Dispose()
         End With
         ' Set whether or not a row was chosen in the list.
         mintBoxNo = 3
