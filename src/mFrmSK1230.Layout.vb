@@ -123,7 +123,7 @@ Partial Public Class mFrmSK1230
             ' level 2 is shown, because 3 >= 2.
             If (mudt項目Data(intIndex).mintLevel > 0) AndAlso (mudt項目Data(intIndex).mintLevel >= gintIni端末Level Or mudt項目Data(intIndex).mintLevel >= gintIni担当Level) Then
                 ' Not every routine sets the flag at its own row index: row 13 also sets 14,
-                ' row 14 sets 15, row 15 sets 19, row 16 sets F設定 and row 17 sets 18. Keep
+                ' row 14 sets 15, row 15 sets 19, row 16 sets 17 and row 17 sets 18. Keep
                 ' these offsets in mind when changing the order of the rows or the cases.
                 Select Case intIndex
                     Case 4
@@ -575,9 +575,9 @@ Partial Public Class mFrmSK1230
             .ImeMode = Windows.Forms.ImeMode.NoControl
             .NnsMode = NnsTextBox.NnsTextBox.USE_MODE.IME_DISABLED
         End With
-        ' The flag for cost is F設定 rather than the row index.
-        Me.mbln有効(F設定) = True
-        gobjHINBAN.mbln有効(F設定) = Me.mbln有効(F設定)
+        ' The flag for cost is 17 rather than the row index.
+        Me.mbln有効(17) = True
+        gobjHINBAN.mbln有効(17) = Me.mbln有効(17)
     End Sub
 
     ' プレス

@@ -23,7 +23,7 @@ Partial Public Class mFrmSK1230
         cntTextBox(1) = Nothing
         ' Index n here matches slot n of mudt項目Data, cntlbl and cntTextBox2. The loop below
         ' attaches handlers to every slot from 2 to 14, so each of those slots must hold a text
-        ' box, and the F-key constants used as indices must cover 11 to 13.
+        ' box.
         cntTextBox(2) = txtMAKER
         cntTextBox(3) = txtHINBAN
         cntTextBox(4) = txtNM
@@ -33,9 +33,9 @@ Partial Public Class mFrmSK1230
         cntTextBox(8) = txtKIKAKCD2
         cntTextBox(9) = txtKIKAKCD3
         cntTextBox(10) = txtKIKAKCD4
-        cntTextBox(F検索) = txtKIKAKCD5
-        cntTextBox(F実行) = txtKIKAKCD6
-        cntTextBox(F担当) = txtHINKUBN
+        cntTextBox(11) = txtKIKAKCD5
+        cntTextBox(12) = txtKIKAKCD6
+        cntTextBox(13) = txtHINKUBN
         cntTextBox(14) = txtLABELNO
 
         '品番名等の配列
@@ -48,9 +48,9 @@ Partial Public Class mFrmSK1230
         cntlbl(8) = lblKIKAKCD2
         cntlbl(9) = lblKIKAKCD3
         cntlbl(10) = lblKIKAKCD4
-        cntlbl(F検索) = lblKIKAKCD5
-        cntlbl(F実行) = lblKIKAKCD6
-        cntlbl(F担当) = lblHINKUBN
+        cntlbl(11) = lblKIKAKCD5
+        cntlbl(12) = lblKIKAKCD6
+        cntlbl(13) = lblHINKUBN
         cntlbl(14) = lblLABELNO
 
         '品番名等の配列
@@ -64,9 +64,9 @@ Partial Public Class mFrmSK1230
         cntTextBox2(8) = txtKIKAKCD2_NM
         cntTextBox2(9) = txtKIKAKCD3_NM
         cntTextBox2(10) = txtKIKAKCD4_NM
-        cntTextBox2(F検索) = txtKIKAKCD5_NM
-        cntTextBox2(F実行) = txtKIKAKCD6_NM
-        cntTextBox2(F担当) = txtHINKUBN_NM
+        cntTextBox2(11) = txtKIKAKCD5_NM
+        cntTextBox2(12) = txtKIKAKCD6_NM
+        cntTextBox2(13) = txtHINKUBN_NM
         cntTextBox2(14) = txtLABELNO_NM
 
         For intWk As Integer = 2 To 14
@@ -443,9 +443,9 @@ Partial Public Class mFrmSK1230
         mudt項目Data(intCnt).mintIndex = CInt(strData(8))
         mudt項目Data(intCnt).mintTabStop = CInt(strData(9))
         mudt項目Data(intCnt).mintHome = CInt(strData(10))
-        mudt項目Data(intCnt).mstrNewSet = strData(F検索)
-        mudt項目Data(intCnt).mstrMemo1 = strData(F実行)
-        mudt項目Data(intCnt).mstrMemo2 = strData(F担当)
+        mudt項目Data(intCnt).mstrNewSet = strData(11)
+        mudt項目Data(intCnt).mstrMemo1 = strData(12)
+        mudt項目Data(intCnt).mstrMemo2 = strData(13)
     End Sub
 
 
@@ -711,7 +711,7 @@ Partial Public Class mFrmSK1230
                 Next intCnt
 
             Case 13
-                subSNAME_KeySet(F担当)
+                subSNAME_KeySet(13)
 
             Case 7 To 12
                 Dim intKikaku As Integer

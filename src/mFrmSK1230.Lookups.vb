@@ -76,13 +76,13 @@ Partial Public Class mFrmSK1230
 
         Dim strNM As String = ""
 
-        ' Index 5 looks up the season under main key 3. F担当 looks up the product class under the
-        ' item's product-class kind taken from fncItemCheck.
+        ' Index 5 looks up the season under main key 3. Index 13 looks up the product class under
+        ' the item's product-class kind taken from fncItemCheck.
         Select Case intIndex
             Case 5
                 mintMain = 3
                 mlngSub = CLng(txtKISETU.Text)
-            Case F担当
+            Case 13
                 mintMain = mintBUMON_HINKUBN
                 mlngSub = CLng(txtHINKUBN.Text)
         End Select
@@ -92,21 +92,21 @@ Partial Public Class mFrmSK1230
         If fncSNAME_check(mintMain, mlngSub, strNM) = True Then
             Select Case intIndex
                 Case 5 : txtKISETU_NM.Text = strNM
-                Case F担当 : txtHINKUBN_NM.Text = strNM
+                Case 13 : txtHINKUBN_NM.Text = strNM
             End Select
 
         Else
 
             Select Case intIndex
                 Case 5 : txtKISETU_NM.Text = strNM
-                Case F担当 : txtHINKUBN_NM.Text = strNM
+                Case 13 : txtHINKUBN_NM.Text = strNM
             End Select
 
             Select Case intIndex
                 Case 5
                     txtKISETU.Focus()
                     txtKISETU.SelectAll()
-                Case F担当
+                Case 13
                     txtHINKUBN.Focus()
                     txtHINKUBN.SelectAll()
             End Select
@@ -154,7 +154,7 @@ Partial Public Class mFrmSK1230
 
         ' Starts at 7, the control index of spec slot 1, and clears both the heading label and the
         ' name box.
-        For intControlIndex = 7 To F実行
+        For intControlIndex = 7 To 12
             cntlbl(intControlIndex).Text = ""
             cntTextBox2(intControlIndex).Text = ""
         Next
@@ -366,7 +366,7 @@ Partial Public Class mFrmSK1230
             ' because CInt converts it.
             txtNM.Text = mudt項目Data(4).mstrNewSet
             txtKISETU.Text = Format(CInt(mudt項目Data(5).mstrNewSet), "#0")
-            txtHINKUBN.Text = Format(CInt(mudt項目Data(F担当).mstrNewSet), "#0")
+            txtHINKUBN.Text = Format(CInt(mudt項目Data(13).mstrNewSet), "#0")
 
             txtITEM.Text = Format(CInt(mudt項目Data(6).mstrNewSet), "#0")
             txtLABELNO.Text = Format(CInt(mudt項目Data(14).mstrNewSet), "#0")
@@ -375,12 +375,12 @@ Partial Public Class mFrmSK1230
             txtKIKAKCD2.Text = Format(CInt(mudt項目Data(8).mstrNewSet), "#0")
             txtKIKAKCD3.Text = Format(CInt(mudt項目Data(9).mstrNewSet), "#0")
             txtKIKAKCD4.Text = Format(CInt(mudt項目Data(10).mstrNewSet), "#0")
-            txtKIKAKCD5.Text = Format(CInt(mudt項目Data(F検索).mstrNewSet), "#0")
-            txtKIKAKCD6.Text = Format(CInt(mudt項目Data(F実行).mstrNewSet), "#0")
+            txtKIKAKCD5.Text = Format(CInt(mudt項目Data(11).mstrNewSet), "#0")
+            txtKIKAKCD6.Text = Format(CInt(mudt項目Data(12).mstrNewSet), "#0")
 
             txtItak.Text = Format(CInt(mudt項目Data(15).mstrNewSet), "#0")
             txtGenka.Text = Format(CInt(mudt項目Data(16).mstrNewSet), "#,##0")
-            txtPres.Text = Format(CInt(mudt項目Data(F設定).mstrNewSet), "#,##0")
+            txtPres.Text = Format(CInt(mudt項目Data(17).mstrNewSet), "#,##0")
             txtUkin.Text = Format(CInt(mudt項目Data(18).mstrNewSet), "#,##0")
 
             Call sub処理区分画面設定()
@@ -480,14 +480,14 @@ Partial Public Class mFrmSK1230
 
         End If
 
-        ' Season and product-class searches both open master F担当. mintInMasterSub selects the
+        ' Season and product-class searches both open master 13. mintInMasterSub selects the
         ' list: 3 for season, the item's product-class kind for product class.
         If intHome = 1303 Then
-            intIndex = F担当
+            intIndex = 13
             gfrmMs_Get.mintInMasterSub = 3
         End If
         If intHome = 1391 Then
-            intIndex = F担当
+            intIndex = 13
             gfrmMs_Get.mintInMasterSub = mintBUMON_HINKUBN
         End If
 

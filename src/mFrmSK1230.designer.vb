@@ -746,7 +746,7 @@ Partial Class mFrmSK1230
         Me.txtKIKAKCD4.NnsSelAll = True
         Me.txtKIKAKCD4.Nnsﾏｲﾅｽ = False
         Me.txtKIKAKCD4.Size = New System.Drawing.Size(44, 22)
-        Me.txtKIKAKCD4.TabIndex = F検索
+        Me.txtKIKAKCD4.TabIndex = 11
         Me.txtKIKAKCD4.Tag = "11"
         Me.txtKIKAKCD4.Text = " "
         Me.txtKIKAKCD4.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
@@ -820,7 +820,7 @@ Partial Class mFrmSK1230
         Me.txtKIKAKCD5.NnsSelAll = True
         Me.txtKIKAKCD5.Nnsﾏｲﾅｽ = False
         Me.txtKIKAKCD5.Size = New System.Drawing.Size(44, 22)
-        Me.txtKIKAKCD5.TabIndex = F実行
+        Me.txtKIKAKCD5.TabIndex = 12
         Me.txtKIKAKCD5.Tag = "12"
         Me.txtKIKAKCD5.Text = " "
         Me.txtKIKAKCD5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
@@ -894,7 +894,7 @@ Partial Class mFrmSK1230
         Me.txtKIKAKCD6.NnsSelAll = True
         Me.txtKIKAKCD6.Nnsﾏｲﾅｽ = False
         Me.txtKIKAKCD6.Size = New System.Drawing.Size(44, 22)
-        Me.txtKIKAKCD6.TabIndex = F担当
+        Me.txtKIKAKCD6.TabIndex = 13
         Me.txtKIKAKCD6.Tag = "13"
         Me.txtKIKAKCD6.Text = " "
         Me.txtKIKAKCD6.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
