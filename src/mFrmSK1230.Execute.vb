@@ -152,11 +152,11 @@ Partial Public Class mFrmSK1230
         '実行処理
         '-----------------------------------------------------------
         If gblnIni実行chk = True Then
-            If mint処理区分 = 1 Then
+            If mint処理区分 = 新規 Then
                 strMsg = "　新規登録処理　を実行してもいいですか？　"
-            ElseIf mint処理区分 = 2 Then
+            ElseIf mint処理区分 = 変更 Then
                 strMsg = "　変更登録処理　を実行してもいいですか？　"
-            ElseIf mint処理区分 = 3 Then
+            ElseIf mint処理区分 = 削除 Then
                 strMsg = "　削除処理　を実行してもいいですか？　"
             End If
             ret = MessageBox.Show(strMsg, "確認", MessageBoxButtons.YesNo)
@@ -174,7 +174,7 @@ Partial Public Class mFrmSK1230
         ' the same item number since it was loaded.
         blnRet = gobjHINBAN.Fnc品番_Check
 
-        If mint処理区分 = 1 Then
+        If mint処理区分 = 新規 Then
 
             ' The warning is followed by the failure message, since blnRetResult stays False.
             If blnRet = True Then
@@ -200,15 +200,15 @@ Partial Public Class mFrmSK1230
         End If
 
         If blnRetResult = True Then
-            If mint処理区分 = 1 Then
+            If mint処理区分 = 新規 Then
                 CntFP.mcntFPstrMsg = "ブランド : " & mintMAKER & _
                     vbCrLf & "品番: " & mstrHINBAN & vbCrLf & _
                     " を新規登録しました。"
-            ElseIf mint処理区分 = 2 Then
+            ElseIf mint処理区分 = 変更 Then
                 CntFP.mcntFPstrMsg = "ブランド : " & mintMAKER & _
                     vbCrLf & "品番: " & mstrHINBAN & vbCrLf & _
                     " を変更登録しました。"
-            ElseIf mint処理区分 = 3 Then
+            ElseIf mint処理区分 = 削除 Then
                 CntFP.mcntFPstrMsg = "ブランド : " & mintMAKER & _
                     vbCrLf & "品番: " & mstrHINBAN & vbCrLf & _
                     " を削除しました。"
@@ -225,7 +225,7 @@ Partial Public Class mFrmSK1230
 
     Private Function fnc変更削除() As Boolean
         ' Any mode other than 2 deletes, so this must only be reached with mode 2 or 3.
-        If mint処理区分 = 2 Then
+        If mint処理区分 = 変更 Then
             fnc変更削除 = fnc変更処理()
         Else
             fnc変更削除 = fnc削除処理()

@@ -106,41 +106,41 @@ Partial Public Class mFrmSK1230
         End With
         With CntFP
             .mcntFPintF_FUNC(0) = True
-            .mcntFPintF_FUNC(1) = True
-            .mcntFPstrL_NAME(1) = "F1"
-            .mcntFPstrB_NAME(1) = "終了"
-            .mcntFPcolBColor(1) = System.Drawing.Color.LightCoral
-            .mcntFPcolFColor(1) = System.Drawing.Color.Black
-            .mcntFPintF_FUNC(3) = False
-            .mcntFPstrL_NAME(3) = "F3"
-            .mcntFPstrB_NAME(3) = "中止"
-            .mcntFPcolBColor(3) = System.Drawing.Color.LightPink
-            .mcntFPcolFColor(3) = System.Drawing.Color.Red
-            .mcntFPintF_FUNC(5) = True
-            .mcntFPstrL_NAME(5) = "F5"
-            .mcntFPstrB_NAME(5) = "フリー"
-            .mcntFPcolBColor(5) = gcolBフリー
-            .mcntFPcolFColor(5) = gcolFフリー
-            .mcntFPintF_FUNC(6) = True
-            .mcntFPstrL_NAME(6) = "F6"
-            .mcntFPstrB_NAME(6) = "新規"
-            .mcntFPcolBColor(6) = gcolB新規
-            .mcntFPcolFColor(6) = gcolF新規
-            .mcntFPintF_FUNC(7) = True
-            .mcntFPstrL_NAME(7) = "F7"
-            .mcntFPstrB_NAME(7) = "変更"
-            .mcntFPcolBColor(7) = gcolB変更
-            .mcntFPcolFColor(7) = gcolF変更
-            .mcntFPintF_FUNC(8) = True
-            .mcntFPstrL_NAME(8) = "F8"
-            .mcntFPstrB_NAME(8) = "削除"
-            .mcntFPcolBColor(8) = gcolB削除
-            .mcntFPcolFColor(8) = gcolF削除
-            .mcntFPintF_FUNC(9) = True
-            .mcntFPstrL_NAME(9) = "F9"
-            .mcntFPstrB_NAME(9) = "出力"
-            .mcntFPcolBColor(9) = gcolB印字
-            .mcntFPcolFColor(9) = gcolF印字
+            .mcntFPintF_FUNC(F終了) = True
+            .mcntFPstrL_NAME(F終了) = "F1"
+            .mcntFPstrB_NAME(F終了) = "終了"
+            .mcntFPcolBColor(F終了) = System.Drawing.Color.LightCoral
+            .mcntFPcolFColor(F終了) = System.Drawing.Color.Black
+            .mcntFPintF_FUNC(F中止) = False
+            .mcntFPstrL_NAME(F中止) = "F3"
+            .mcntFPstrB_NAME(F中止) = "中止"
+            .mcntFPcolBColor(F中止) = System.Drawing.Color.LightPink
+            .mcntFPcolFColor(F中止) = System.Drawing.Color.Red
+            .mcntFPintF_FUNC(Fフリー) = True
+            .mcntFPstrL_NAME(Fフリー) = "F5"
+            .mcntFPstrB_NAME(Fフリー) = "フリー"
+            .mcntFPcolBColor(Fフリー) = gcolBフリー
+            .mcntFPcolFColor(Fフリー) = gcolFフリー
+            .mcntFPintF_FUNC(F新規) = True
+            .mcntFPstrL_NAME(F新規) = "F6"
+            .mcntFPstrB_NAME(F新規) = "新規"
+            .mcntFPcolBColor(F新規) = gcolB新規
+            .mcntFPcolFColor(F新規) = gcolF新規
+            .mcntFPintF_FUNC(F変更) = True
+            .mcntFPstrL_NAME(F変更) = "F7"
+            .mcntFPstrB_NAME(F変更) = "変更"
+            .mcntFPcolBColor(F変更) = gcolB変更
+            .mcntFPcolFColor(F変更) = gcolF変更
+            .mcntFPintF_FUNC(F削除) = True
+            .mcntFPstrL_NAME(F削除) = "F8"
+            .mcntFPstrB_NAME(F削除) = "削除"
+            .mcntFPcolBColor(F削除) = gcolB削除
+            .mcntFPcolFColor(F削除) = gcolF削除
+            .mcntFPintF_FUNC(F出力) = True
+            .mcntFPstrL_NAME(F出力) = "F9"
+            .mcntFPstrB_NAME(F出力) = "出力"
+            .mcntFPcolBColor(F出力) = gcolB印字
+            .mcntFPcolFColor(F出力) = gcolF印字
             .mcntFPintF_FUNC(F検索) = False
             .mcntFPstrL_NAME(F検索) = "F11"
             .mcntFPstrB_NAME(F検索) = "検索"
@@ -168,7 +168,7 @@ Partial Public Class mFrmSK1230
         CntFP.cntsubFP_Disp(1)
 
         '**処理区分
-        mint処理区分 = 0
+        mint処理区分 = フリー
         Call sub処理区分画面設定()
 
         ' Resets the screen and applies the mode from the ini file, which may replace the mode 0
@@ -460,13 +460,13 @@ Partial Public Class mFrmSK1230
         Call sub画面りセット()
 
         ' After a reset F12 stays off and every other key is enabled.
-        Fkey(1) = True
-        Fkey(3) = True
-        Fkey(5) = True
-        Fkey(6) = True
-        Fkey(7) = True
-        Fkey(8) = True
-        Fkey(9) = True
+        Fkey(F終了) = True
+        Fkey(F中止) = True
+        Fkey(Fフリー) = True
+        Fkey(F新規) = True
+        Fkey(F変更) = True
+        Fkey(F削除) = True
+        Fkey(F出力) = True
         Fkey(F検索) = True
         Fkey(F実行) = False
         Fkey(F担当) = True
@@ -581,28 +581,28 @@ Partial Public Class mFrmSK1230
 #Region " Fキー押下処理 "
 
     Private Sub CntFP_cntFkey_Down(ByVal e As Integer) Handles CntFP.cntFkey_Down
-        If e = 1 Then
+        If e = F終了 Then
             Call Me.Close()
-        ElseIf e = 3 Then
+        ElseIf e = F中止 Then
             Call sub画面初期化()
-        ElseIf e = 5 Then
+        ElseIf e = Fフリー Then
             ' F5 to F8 select modes 0 to 3; no key here selects mode 4.
-            mint処理区分 = 0
+            mint処理区分 = フリー
             Call sub処理区分画面設定()
             txtMAKER.Focus()
-        ElseIf e = 6 Then
-            mint処理区分 = 1
+        ElseIf e = F新規 Then
+            mint処理区分 = 新規
             Call sub処理区分画面設定()
             txtMAKER.Focus()
-        ElseIf e = 7 Then
-            mint処理区分 = 2
+        ElseIf e = F変更 Then
+            mint処理区分 = 変更
             Call sub処理区分画面設定()
             txtMAKER.Focus()
-        ElseIf e = 8 Then
-            mint処理区分 = 3
+        ElseIf e = F削除 Then
+            mint処理区分 = 削除
             Call sub処理区分画面設定()
             txtMAKER.Focus()
-        ElseIf e = 9 Then
+        ElseIf e = F出力 Then
             ' F9 passes 0 and F11 passes 1 to the same list routine.
             Call sub品番一覧検索_Out(0)
         ElseIf e = F検索 Then
@@ -633,26 +633,26 @@ Partial Public Class mFrmSK1230
 
     Private Sub sub処理区分画面設定()
         Select Case mint処理区分
-            Case 0
+            Case フリー
                 Me.BackColor = gcolBフリー
                 lbl処理区分.ForeColor = gcolFフリー
                 lbl処理区分.Text = gstrフリー処理
-            Case 1
+            Case 新規
                 Me.BackColor = gcolB新規
                 lbl処理区分.ForeColor = gcolF新規
                 lbl処理区分.Text = gstr新規処理
-            Case 2
+            Case 変更
                 Me.BackColor = gcolB変更
                 lbl処理区分.ForeColor = gcolF変更
                 lbl処理区分.Text = gstr変更処理
                 ' This changes Fkey only; the panel shows it at the next subFkey_Function call.
                 Me.Fkey(F検索) = False
-            Case 3
+            Case 削除
                 Me.BackColor = gcolB削除
                 lbl処理区分.ForeColor = gcolF削除
                 lbl処理区分.Text = gstr削除処理
                 Me.Fkey(F検索) = False
-            Case 4
+            Case 出力
                 Me.BackColor = gcolB印字
                 lbl処理区分.ForeColor = gcolF印字
                 lbl処理区分.Text = gstr印字処理

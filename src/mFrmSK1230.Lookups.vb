@@ -273,9 +273,9 @@ Partial Public Class mFrmSK1230
     '区分=0（エンター）はNEW区分、2=更新 3=複製区分の場合Dataget
     Private Sub sub判定_Get()
 
-        If mint処理区分 = 0 Or mint処理区分 = 2 Or mint処理区分 = 3 Then
+        If mint処理区分 = フリー Or mint処理区分 = 変更 Or mint処理区分 = 削除 Then
 
-            If mint処理区分 = 0 Then mint処理区分 = 2
+            If mint処理区分 = フリー Then mint処理区分 = 変更
 
             ' Reads the record already fetched into mudtHINBAN(0), so a successful lookup must
             ' come before this call.
@@ -310,16 +310,16 @@ Partial Public Class mFrmSK1230
 
             ' All flags are set before subFkey_Function, which applies them to the function-key
             ' panel.
-            Fkey(3) = True
-            Fkey(7) = True
-            Fkey(8) = True
+            Fkey(F中止) = True
+            Fkey(F変更) = True
+            Fkey(F削除) = True
             Fkey(F実行) = True
 
-            Fkey(9) = False
+            Fkey(F出力) = False
             Fkey(F検索) = False
-            Fkey(1) = False
-            Fkey(5) = False
-            Fkey(6) = False
+            Fkey(F終了) = False
+            Fkey(Fフリー) = False
+            Fkey(F新規) = False
             Fkey(F担当) = False
             Fkey(F設定) = False
 
@@ -358,9 +358,9 @@ Partial Public Class mFrmSK1230
     'SELECTNG
     Private Sub sub判定_Noget()
 
-        If mint処理区分 = 0 Or mint処理区分 = 1 Then
+        If mint処理区分 = フリー Or mint処理区分 = 新規 Then
 
-            mint処理区分 = 1
+            mint処理区分 = 新規
 
             ' Defaults come from mstrNewSet. Apart from the name, each must hold numeric text
             ' because CInt converts it.
@@ -387,14 +387,14 @@ Partial Public Class mFrmSK1230
 
             ' New mode enables key 1 instead of 7 and 8, which stay available only for a loaded
             ' record.
-            Fkey(1) = True
-            Fkey(3) = True
+            Fkey(F終了) = True
+            Fkey(F中止) = True
             Fkey(F実行) = True
-            Fkey(5) = False
-            Fkey(6) = False
-            Fkey(7) = False
-            Fkey(8) = False
-            Fkey(9) = False
+            Fkey(Fフリー) = False
+            Fkey(F新規) = False
+            Fkey(F変更) = False
+            Fkey(F削除) = False
+            Fkey(F出力) = False
             Fkey(F検索) = False
             Fkey(F担当) = False
             Fkey(F設定) = False
