@@ -35,7 +35,7 @@ Module ModSK1230_Main
     Public gintIni端末 As Integer
     Public gstrIni端末名称 As String
     Public glngIni担当者 As Long
-    Public gintInt複数起動 As Integer
+    Public gintIni複数起動 As Integer
     Public gstrIniオラクル As String
 
     Public gstrIniCSV_READ_PATH As String
@@ -71,7 +71,6 @@ Module ModSK1230_Main
     Public gintSTART_Time As Integer '09.04.21
 
     Public gintBrand As Integer
-    Public gintLastNns As Integer
     Public gintLastWelvolor As Integer
 
 
@@ -171,7 +170,7 @@ Module ModSK1230_Main
             gintIni端末 = .Xml初期設定.Xml端末
             gstrIni端末名称 = .Xml初期設定.Xml端末名称
             glngIni担当者 = .Xml初期設定.Xml担当者
-            gintInt複数起動 = .Xml初期設定.Xml複数起動
+            gintIni複数起動 = .Xml初期設定.Xml複数起動
             gstrIniオラクル = .Xml初期設定.Xmlオラクル
 
             gstrIniCSV_READ_PATH = .Xml初期設定.XmlCSV_READ_PATH

@@ -157,11 +157,11 @@ Partial Public Class mFrmSK1230
                     Case 18
                         Call sub上代(intIndex)
                 End Select
-                ' gintLastNns holds the highest tab index among the rows that passed the level
-                ' check. Here it only ever grows, so a later call never lowers it, and rows 2
-                ' and 3 are not counted.
-                If mudt項目Data(intIndex).mintIndex > gintLastNns Then
-                    gintLastNns = mudt項目Data(intIndex).mintIndex
+                ' gintLastWelvolor holds the highest tab index among the rows that passed the
+                ' level check. Here it only ever grows, so a later call never lowers it, and rows
+                ' 2 and 3 are not counted.
+                If mudt項目Data(intIndex).mintIndex > gintLastWelvolor Then
+                    gintLastWelvolor = mudt項目Data(intIndex).mintIndex
                 End If
             End If
         Next intIndex
