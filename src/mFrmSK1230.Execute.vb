@@ -90,15 +90,15 @@ Partial Public Class mFrmSK1230
     ''' the screen.
     ''' </summary>
     Private Sub sub品番一覧検索_Out(ByVal intMode As Integer)
-        Dim objMaker As frmHINBAN_Out.mFrmHINBAN_OUT
+        Dim objHINBAN_Out As frmHINBAN_Out.mFrmHINBAN_OUT
         If txtMAKER.Text = vbNullString Then
             ' An empty brand box searches brand 0, since 0 is passed as both From and To.
             gintBrand = 0
         Else
             gintBrand = CInt(txtMAKER.Text)
         End If
-        objMaker = New frmHINBAN_Out.mFrmHINBAN_OUT
-        With objMaker
+        objHINBAN_Out = New frmHINBAN_Out.mFrmHINBAN_OUT
+        With objHINBAN_Out
             .mblnInCond1_Flag = True
             .mstrInCond1_Name = "ブランド:"
             .mlngInCond1_From = gintBrand
@@ -114,7 +114,7 @@ Partial Public Class mFrmSK1230
             .ShowDialog()
             ' The With block keeps its own reference, so the members below still reach the dialog
             ' after the variable is cleared.
-            objMaker = Nothing
+            objHINBAN_Out = Nothing
             .mbln選択 = False
 
             If .mblnOutFlag Then
@@ -397,15 +397,15 @@ Partial Public Class mFrmSK1230
     ''' True.
     ''' </summary>
     Public Sub sub担当者変更(ByVal lngTanto_CD As Long, ByVal blnCheck As Boolean)
-        Dim intRtn As Boolean
+        Dim blnRtn As Boolean
 
         ' The flag skips the check for this one call only, because it is cleared at the end either
         ' way.
         If mblnChk_Cancel = False Then                      'F8 or F3があった場合はチェックは行わない
             gobjTanto.mintKAISYA = gintIni会社              '会社:全社用
             gobjTanto.mlngCD = lngTanto_CD                  '担当者：CD
-            intRtn = gobjTanto.fncTANTO_Check
-            If intRtn = True Then
+            blnRtn = gobjTanto.fncTANTO_Check
+            If blnRtn = True Then
                 ' A stored password of 0 means none is set.
                 If gobjTanto.mintPassWord = 0 Or blnCheck = False Then 'パスワード未入力 or チェック不要
                     CntHP.mcntHP_NAME(8) = Format(lngTanto_CD, "#0")

@@ -841,9 +841,9 @@ Partial Public Class mFrmSK1230
 
         Dim blnSQL As Boolean
 
-        Dim blnごげんか As Boolean
+        Dim bln存在 As Boolean
 
-        blnごげんか = True
+        bln存在 = True
 
         ' The brand box must hold a number here as well, or CInt throws.
         mintMAKER = CInt(txtMAKER.Text)
@@ -865,13 +865,13 @@ Partial Public Class mFrmSK1230
             If blnSQL Then
             Else
                 'Fnc品番_Getで表示
-                blnごげんか = False
+                bln存在 = False
             End If
 
         End With
 
         ' True only when Fnc品番_Get finds the brand and product number.
-        Return blnごげんか
+        Return bln存在
 
     End Function
 #End Region

@@ -163,47 +163,47 @@ Partial Public Class mFrmSK1230
 
     End Sub
     Private Sub subKIKAK_KeySet(ByVal intIndex As Integer)
-        Dim intCD As Integer
-        Dim intHINKUBN As Integer
+        Dim intMEIS As Integer
+        Dim intMode As Integer
         Dim strNM As String = ""
-        Dim cntlblIndex As Integer
+        Dim intControlIndex As Integer
 
         ' Slot controls start at index 7. For example, spec slot 1 maps to control 7 and slot 6
         ' maps to control 12.
-        cntlblIndex = intIndex + 6
+        intControlIndex = intIndex + 6
 
-        intHINKUBN = 0
+        intMode = 0
         strNM = ""
-        intCD = 0
+        intMEIS = 0
 
         ' First call fetches the slot heading for the label. The second call fetches the name of
         ' the entered detail code.
-        If fncKIKAK_check(intHINKUBN, intIndex, intCD, strNM, 0) = True Then
+        If fncKIKAK_check(intMode, intIndex, intMEIS, strNM, 0) = True Then
             ' Heading shown with a "*:" suffix, the same marker other labels carry.
-            cntlbl(cntlblIndex).Text = strNM & "*:"
+            cntlbl(intControlIndex).Text = strNM & "*:"
         Else
-            cntlbl(cntlblIndex).Text = ""
+            cntlbl(intControlIndex).Text = ""
         End If
 
-        If cntTextBox(cntlblIndex).Text = "" Then
+        If cntTextBox(intControlIndex).Text = "" Then
             Exit Sub
         End If
 
-        intHINKUBN = 1
+        intMode = 1
         Select Case intIndex
-            Case 1 : intCD = CInt(txtKIKAKCD1.Text)
-            Case 2 : intCD = CInt(txtKIKAKCD2.Text)
-            Case 3 : intCD = CInt(txtKIKAKCD3.Text)
-            Case 4 : intCD = CInt(txtKIKAKCD4.Text)
-            Case 5 : intCD = CInt(txtKIKAKCD5.Text)
-            Case 6 : intCD = CInt(txtKIKAKCD6.Text)
+            Case 1 : intMEIS = CInt(txtKIKAKCD1.Text)
+            Case 2 : intMEIS = CInt(txtKIKAKCD2.Text)
+            Case 3 : intMEIS = CInt(txtKIKAKCD3.Text)
+            Case 4 : intMEIS = CInt(txtKIKAKCD4.Text)
+            Case 5 : intMEIS = CInt(txtKIKAKCD5.Text)
+            Case 6 : intMEIS = CInt(txtKIKAKCD6.Text)
             Case Else : Exit Sub
         End Select
 
-        If fncKIKAK_check(intHINKUBN, intIndex, intCD, strNM, 1) = True Then
-            cntTextBox2(cntlblIndex).Text = strNM
+        If fncKIKAK_check(intMode, intIndex, intMEIS, strNM, 1) = True Then
+            cntTextBox2(intControlIndex).Text = strNM
         Else
-            cntTextBox2(cntlblIndex).Text = ""
+            cntTextBox2(intControlIndex).Text = ""
         End If
 
     End Sub
