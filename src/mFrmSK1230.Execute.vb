@@ -168,7 +168,6 @@ Partial Public Class mFrmSK1230
             .mintKAISYA = gintIni会社
             .mintMAKER = mintMAKER
             .mstrHINBAN = mstrHINBAN
-            .mintKAISYA = gintIni会社
         End With
         ' Checked again just before writing, because another terminal may have added or deleted
         ' the same item number since it was loaded.
@@ -368,28 +367,21 @@ Partial Public Class mFrmSK1230
 
 
     Private Function fnc新規登録処理() As Boolean
-        Dim ret As Boolean
-
         Call subKey_Set()
 
-        ret = gobjHINBAN.fnc品番_新規()
-        Return ret
+        Return gobjHINBAN.fnc品番_新規()
 
     End Function
 
     Private Function fnc変更処理() As Boolean
-        Dim ret As Boolean
         Call subKey_Set()
-        ret = gobjHINBAN.fnc品番_変更()
-        Return ret
+        Return gobjHINBAN.fnc品番_変更()
 
     End Function
 
     Private Function fnc削除処理() As Boolean
-        Dim ret As Boolean
         Call subKey_Set()
-        ret = gobjHINBAN.fnc品番_削除()
-        Return ret
+        Return gobjHINBAN.fnc品番_削除()
     End Function
 
     ''' <summary>

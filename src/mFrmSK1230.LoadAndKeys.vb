@@ -258,12 +258,6 @@ Partial Public Class mFrmSK1230
         mconCONTROL = Me.ActiveControl
 
         Call subInputText()
-
-        Dim tbox As NnsTextBox.NnsTextBox
-        Dim intNo As Integer
-
-        tbox = sender
-        intNo = tbox.TabIndex
     End Sub
 #End Region
 
@@ -429,23 +423,20 @@ Partial Public Class mFrmSK1230
     ''' integer field throws here.
     ''' </summary>
     Private Sub sub各項目定義変換処理(ByVal strData() As String, ByVal intIndex As Integer)
-        Dim intCnt As Integer
-
-        intCnt = intIndex
-        mudt項目Data(intCnt).mstrName = strData(0)
-        mudt項目Data(intCnt).mintLevel = CInt(strData(1))
-        mudt項目Data(intCnt).mintTag = CInt(strData(2))
-        mudt項目Data(intCnt).mintLine = CInt(strData(3))
-        mudt項目Data(intCnt).mintPos1 = CInt(strData(4))
-        mudt項目Data(intCnt).mintPos2 = CInt(strData(5))
-        mudt項目Data(intCnt).mintPos3 = CInt(strData(6))
-        mudt項目Data(intCnt).mintPos4 = CInt(strData(7))
-        mudt項目Data(intCnt).mintIndex = CInt(strData(8))
-        mudt項目Data(intCnt).mintTabStop = CInt(strData(9))
-        mudt項目Data(intCnt).mintHome = CInt(strData(10))
-        mudt項目Data(intCnt).mstrNewSet = strData(11)
-        mudt項目Data(intCnt).mstrMemo1 = strData(12)
-        mudt項目Data(intCnt).mstrMemo2 = strData(13)
+        mudt項目Data(intIndex).mstrName = strData(0)
+        mudt項目Data(intIndex).mintLevel = CInt(strData(1))
+        mudt項目Data(intIndex).mintTag = CInt(strData(2))
+        mudt項目Data(intIndex).mintLine = CInt(strData(3))
+        mudt項目Data(intIndex).mintPos1 = CInt(strData(4))
+        mudt項目Data(intIndex).mintPos2 = CInt(strData(5))
+        mudt項目Data(intIndex).mintPos3 = CInt(strData(6))
+        mudt項目Data(intIndex).mintPos4 = CInt(strData(7))
+        mudt項目Data(intIndex).mintIndex = CInt(strData(8))
+        mudt項目Data(intIndex).mintTabStop = CInt(strData(9))
+        mudt項目Data(intIndex).mintHome = CInt(strData(10))
+        mudt項目Data(intIndex).mstrNewSet = strData(11)
+        mudt項目Data(intIndex).mstrMemo1 = strData(12)
+        mudt項目Data(intIndex).mstrMemo2 = strData(13)
     End Sub
 
 
@@ -878,7 +869,7 @@ Partial Public Class mFrmSK1230
 
 #Region "BUMON"
     Private Sub subBUMON_INPUT()
-        mintBUMON_BAK = CInt((txtITEM.Text.Trim))
+        mintBUMON_BAK = CInt(txtITEM.Text.Trim)
     End Sub
 #End Region
 

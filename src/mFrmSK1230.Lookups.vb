@@ -448,13 +448,8 @@ Partial Public Class mFrmSK1230
     Private Sub subHome_Key_Down(ByVal intHome As Integer)
 
         Dim intIndex As Integer
-        Dim strNM1 As String = ""
-        Dim strNM2 As String = ""
 
         intIndex = intHome
-
-        strNM1 = ""
-        strNM2 = ""
 
         ' Clears both search conditions first so filters from the previous search do not carry
         ' into this one.
