@@ -11,7 +11,7 @@ Partial Public Class mFrmSK1230
 #Region " 画面ロード "
 
     Private Sub Frm_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        'フェーズ３　画面本体初期化
+        '画面本体初期化
 
         'Version
         gstrVER = "Ver " & Me.ProductVersion
@@ -76,7 +76,7 @@ Partial Public Class mFrmSK1230
             AddHandler cntTextBox(intWk).MouseDoubleClick, AddressOf subTextBox_MouseDoubleClick
         Next
 
-        'フェーズ３　画面本体初期化サブルーチン
+        '画面本体初期化サブルーチン
 
         '*************************************************************************
         '** ヘッダーパネル表示
